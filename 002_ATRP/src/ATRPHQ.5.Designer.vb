@@ -1,0 +1,55 @@
+Partial Class ATRPHQ
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MolecularWeight As System.Windows.Forms.TextBox
+    Friend WithEvents Conversion As System.Windows.Forms.ComboBox
+    Friend WithEvents Label79 As System.Windows.Forms.Label
+    Friend WithEvents Label78 As System.Windows.Forms.Label
+    Friend WithEvents r2 As System.Windows.Forms.TextBox
+    Friend WithEvents f20 As System.Windows.Forms.TextBox
+    Friend WithEvents CoMonomer2 As System.Windows.Forms.ComboBox
+    Friend WithEvents r1 As System.Windows.Forms.TextBox
+    Friend WithEvents label82 As System.Windows.Forms.Label
+    Friend WithEvents f10 As System.Windows.Forms.TextBox
+    Friend WithEvents Label77 As System.Windows.Forms.Label
+    Friend WithEvents CoMonomer1 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents CopolymerizationPlots As System.Windows.Forms.Button
+    Friend WithEvents PictureBox6 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox7 As System.Windows.Forms.PictureBox
+    Friend WithEvents PictureBox8 As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents CoMonomer2Pic As System.Windows.Forms.PictureBox
+    Friend WithEvents GroupBox11 As System.Windows.Forms.GroupBox
+    Friend WithEvents CoMonomer1Pic As System.Windows.Forms.PictureBox
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents APMonomer2 As System.Windows.Forms.TextBox
+    Friend WithEvents APMonomer1 As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents ICARATRP As System.Windows.Forms.RadioButton
+    Friend WithEvents SRNIATRP As System.Windows.Forms.RadioButton
+    Friend WithEvents ReverseATRP As System.Windows.Forms.RadioButton
+    Friend WithEvents NormalATRP As System.Windows.Forms.RadioButton
+    Friend WithEvents Label76 As System.Windows.Forms.Label
+    Friend WithEvents FreeInitiator As System.Windows.Forms.ComboBox
+    Friend WithEvents Label75 As System.Windows.Forms.Label
+    Friend WithEvents I20 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox14 As System.Windows.Forms.GroupBox
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Label74 As System.Windows.Forms.Label
+    Friend WithEvents Tol As System.Windows.Forms.ComboBox
+    Friend WithEvents Label73 As System.Windows.Forms.Label
+    Friend WithEvents te As System.Windows.Forms.ComboBox
+    Friend WithEvents Simulation As System.Windows.Forms.Button
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents LoadingPic As System.Windows.Forms.PictureBox
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents ComboBox13 As System.Windows.Forms.ComboBox
+    Friend WithEvents Label80 As System.Windows.Forms.Label
+    Friend WithEvents RA0 As System.Windows.Forms.ComboBox
+    Friend WithEvents ARGETATRP As System.Windows.Forms.RadioButton
+    Friend WithEvents AGETATRP As System.Windows.Forms.RadioButton
+    Friend WithEvents Button5 As System.Windows.Forms.Button
+End Class

@@ -1,0 +1,18 @@
+Public Class Form1
+
+    Private Sub LoginOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginOK.Click
+        ' Only the exact text "atrp" closes this form and opens the two main forms.
+        If LoginPsw2.Text = "atrp" Then
+            Me.Close()
+            AboutATRP.Show()
+            ATRPHQ.Show()
+        Else
+            MsgBox("Invalid password. Please try again.")
+        End If
+    End Sub
+
+    Private Sub LoginCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginCancel.Click
+        Me.Close()
+    End Sub
+
+End Class
