@@ -22,7 +22,7 @@ namespace atrpsim
 
       string ctfFilePath= assembly.Location;
 
-      int lastDelimiter= ctfFilePath.LastIndexOf(@"\");
+      int lastDelimiter= ctfFilePath.LastIndexOfAny(new char[]{'\\', '/'});
 
       ctfFilePath= ctfFilePath.Remove(lastDelimiter, (ctfFilePath.Length - lastDelimiter));
 

@@ -1,11 +1,11 @@
 Public Class Form1
 
     Private Sub LoginOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginOK.Click
-        ' Only the exact text "atrp" closes this form and opens the two main forms.
+        ' Only the exact text "atrp" opens the two main forms, then closes this form.
         If LoginPsw2.Text = "atrp" Then
-            Me.Close()
             AboutATRP.Show()
             ATRPHQ.Show()
+            Me.Close()
         Else
             MsgBox("Invalid password. Please try again.")
         End If

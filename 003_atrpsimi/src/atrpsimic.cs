@@ -29,7 +29,7 @@ namespace atrpsimi
    
       string ctfFilePath= assembly.Location;
    
-      int lastDelimeterIndex= ctfFilePath.LastIndexOf("\\");
+      int lastDelimeterIndex= ctfFilePath.LastIndexOfAny(new char[]{'\\', '/'});
    
       ctfFilePath= ctfFilePath.Remove(lastDelimeterIndex, (ctfFilePath.Length - lastDelimeterIndex));
 

@@ -1,0 +1,39 @@
+Imports System.Reflection
+
+''' <summary>
+''' Drives the program's forms as a user would, and answers the message boxes that they show.
+''' </summary>
+Module FormDriver
+
+    ''' <summary>
+    ''' Runs the action, closes every message box that it shows and returns the boxes' texts.
+    ''' </summary>
+    Function MessagesShownBy(ByVal action As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim answer As New Timer With {.Interval = 50}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As Form In OpenForms().Where(Function(f) f.GetType().Name = "MessageBoxForm")
+                                        shown.Add(box.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(box))
+                                        box.Close()
+                                    Next
+                                End Sub
+        answer.Start()
+        Try
+            action()
+        Finally
+            answer.Dispose()
+        End Try
+        Return shown
+    End Function
+
+    Function OpenForms() As List(Of Form)
+        Return Application.OpenForms.Cast(Of Form)().ToList()
+    End Function
+
+    Sub CloseAllForms()
+        For Each f As Form In OpenForms()
+            f.Close()
+        Next
+    End Sub
+
+End Module
