@@ -26,6 +26,21 @@ Module FormDriver
         Return shown
     End Function
 
+    ''' <summary>
+    ''' Runs the action and returns the lines that it printed to standard output.
+    ''' </summary>
+    Function PrintedBy(ByVal action As Action) As List(Of String)
+        Dim printed As New IO.StringWriter()
+        Dim standardOutput As IO.TextWriter = Console.Out
+        Console.SetOut(printed)
+        Try
+            action()
+        Finally
+            Console.SetOut(standardOutput)
+        End Try
+        Return printed.ToString().Split({Environment.NewLine}, StringSplitOptions.RemoveEmptyEntries).ToList()
+    End Function
+
     Function OpenForms() As List(Of Form)
         Return Application.OpenForms.Cast(Of Form)().ToList()
     End Function
