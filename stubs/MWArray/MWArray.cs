@@ -22,5 +22,13 @@ namespace MathWorks.MATLAB.NET.Arrays
     {
       this.values= (double[])values.Clone();
     }
+
+    /// <summary>
+    /// The values, in MATLAB's column-major order.
+    /// </summary>
+    public double[] ToVector()
+    {
+      return (double[])values.Clone();
+    }
   }
 }
