@@ -52,3 +52,21 @@ Module FormDriver
     End Sub
 
 End Module
+
+''' <summary>
+''' A test that opens the main window and closes every form when it ends.
+''' </summary>
+Public MustInherit Class MainWindowTest
+    Implements IDisposable
+
+    Protected ReadOnly main As New ATRPHQ()
+
+    Protected Sub New()
+        main.Show()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseAllForms()
+    End Sub
+
+End Class

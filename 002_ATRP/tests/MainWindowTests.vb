@@ -2,17 +2,7 @@
 ''' The main window's own jobs, driven through its controls as a user would.
 ''' </summary>
 Public Class MainWindowTests
-    Implements IDisposable
-
-    Private ReadOnly main As New ATRPHQ()
-
-    Public Sub New()
-        main.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAllForms()
-    End Sub
+    Inherits MainWindowTest
 
     <Fact>
     Public Sub AboutButtonOpensTheAboutWindow()

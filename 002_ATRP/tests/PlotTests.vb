@@ -3,17 +3,7 @@
 ''' prints every cell written and every chart series with its points.
 ''' </summary>
 Public Class PlotTests
-    Implements IDisposable
-
-    Private ReadOnly main As New ATRPHQ()
-
-    Public Sub New()
-        main.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAllForms()
-    End Sub
+    Inherits MainWindowTest
 
     ''' <summary>The last line printed for each series of each chart.</summary>
     Private Shared Function FinalSeries(printed As List(Of String)) As Dictionary(Of String, String)

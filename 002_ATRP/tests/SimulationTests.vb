@@ -2,12 +2,9 @@
 ''' "Simulate it!" on the Kinetics tab, which hands the form's values to the components.
 ''' </summary>
 Public Class SimulationTests
-    Implements IDisposable
-
-    Private ReadOnly main As New ATRPHQ()
+    Inherits MainWindowTest
 
     Public Sub New()
-        main.Show()
         main.Kinetics.SelectedTab = main.KineticData
         main.Monomer.SelectedItem = "St"
         main.Ligand.SelectedItem = "PMDETA"
@@ -15,10 +12,6 @@ Public Class SimulationTests
         main.Temp.SelectedItem = "90"
         main.Solvent.SelectedItem = "MeCN"
         main.DPth.SelectedItem = "20"
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseAllForms()
     End Sub
 
     ''' <summary>The rows of the printed table: t, conversion, ln([M]0/[M]), DPn, DPn,th, PDI.</summary>
