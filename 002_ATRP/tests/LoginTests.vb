@@ -39,4 +39,15 @@ Public Class LoginTests
         Assert.DoesNotContain(GetType(Form1), formsWhileRunning)
     End Sub
 
+    <Fact>
+    Public Sub CancelClosesTheLogin()
+        Dim login As New Form1()
+        login.Show()
+
+        login.LoginCancel.PerformClick()
+
+        Assert.True(login.IsDisposed)
+        Assert.Empty(OpenForms())
+    End Sub
+
 End Class
