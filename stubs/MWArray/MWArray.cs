@@ -1,6 +1,5 @@
 // Stand-in for the MATLAB runtime's .NET array types (MathWorks.MATLAB.NET.Arrays), with only
 // the members that the components and the main window call. It is not the MATLAB runtime.
-using System;
 
 namespace MathWorks.MATLAB.NET.Arrays
 {
