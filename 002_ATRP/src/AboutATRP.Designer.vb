@@ -26,10 +26,9 @@ Partial Class AboutATRP
         '
         'LabelTitle
         '
-        Me.LabelTitle.AutoSize = True
         Me.LabelTitle.Location = New System.Drawing.Point(26, 20)
         Me.LabelTitle.Name = "LabelTitle"
-        Me.LabelTitle.Size = New System.Drawing.Size(27, 13)
+        Me.LabelTitle.Size = New System.Drawing.Size(240, 13)
         Me.LabelTitle.TabIndex = 0
         '
         'LabelVersion
