@@ -71,21 +71,27 @@ Partial Public Class ATRPHQ
         ' The resource name must match the list text exactly. GetObject returns Nothing for an
         ' unknown name, which leaves the picture empty.
         MonomerPic.Image = CType(My.Resources.ResourceManager.GetObject(Monomer.Text), System.Drawing.Image)
-        If Temp.SelectedIndex > -1 Then
+        If Temp.SelectedIndex > -1 And IsNumeric(Temp.Text) Then
             ' kp = e^(A - Ea*1000/8.314/T), with Ea in kJ/mol and T in Kelvin from the Celsius
             ' entry. For St at 60 °C: 33000/8.314/333.15 = 11.91, and e^(18 - 11.91) ≈ 4.4E2. The
             ' inner format rounds to two significant figures before display.
             kp.Text = Format(Format(2.7183 ^ (As16InitKP - (As16InitKP0 * 1000 / 8.314 / (Temp.Text + 273.15))), "0.0E0"), "Scientific")
-            ' The kact temperature factor is 1 at 25 °C and grows by 1 every 15 °C, so 55 °C gives
-            ' 3.
-            kact.Text = Format((Table_ATRP(LigandNum * 3, InitiatorNum2) * ((Temp.Text - 25) / 15 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 0)) / Table_SolventEffect(2, 0), "Scientific")
-            ' kdeact and KATRP grow by 1 every 30 °C instead, so 55 °C gives 2.
-            kdeact.Text = Format((Table_ATRP(LigandNum * 3 + 1, InitiatorNum2) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 1)) / Table_SolventEffect(2, 1), "Scientific")
-            KATRP.Text = Format((Table_ATRP(LigandNum * 3 + 2, InitiatorNum2) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 2)) / Table_SolventEffect(2, 2), "Scientific")
+            ' The three below need a solvent's row of Table_SolventEffect.
+            If Solvent.SelectedIndex > -1 Then
+                ' The kact temperature factor is 1 at 25 °C and grows by 1 every 15 °C, so 55 °C
+                ' gives 3.
+                kact.Text = Format((Table_ATRP(LigandNum * 3, InitiatorNum2) * ((Temp.Text - 25) / 15 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 0)) / Table_SolventEffect(2, 0), "Scientific")
+                ' kdeact and KATRP grow by 1 every 30 °C instead, so 55 °C gives 2.
+                kdeact.Text = Format((Table_ATRP(LigandNum * 3 + 1, InitiatorNum2) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 1)) / Table_SolventEffect(2, 1), "Scientific")
+                KATRP.Text = Format((Table_ATRP(LigandNum * 3 + 2, InitiatorNum2) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 2)) / Table_SolventEffect(2, 2), "Scientific")
+            End If
         End If
         ' Chloride and bromide initiators of one type share the same ki columns. Monomers or
-        ' initiators not listed here leave ki showing its previous value.
-        If Monomer.Text = "St" And (Initiator.Text = "PECl" Or Initiator.Text = "PEBr") Then
+        ' initiators not listed here, or a temperature box that holds no number, leave ki showing
+        ' its previous value.
+        If Not IsNumeric(Temp.Text) Then
+
+        ElseIf Monomer.Text = "St" And (Initiator.Text = "PECl" Or Initiator.Text = "PEBr") Then
             ki.Text = Format(2.7183 ^ (Table_ki(0, 6) - (Table_ki(0, 7) * 1000 / 8.314 / (Temp.Text + 273.15))), "Scientific")
 
         ElseIf Monomer.Text = "St" And (Initiator.Text = "MClP" Or Initiator.Text = "MBrP") Then
@@ -168,9 +174,8 @@ Partial Public Class ATRPHQ
         End If
         ''''''''''Find out the pictures of corresponding Ligands'''''''''''
         LigandPic.Image = CType(My.Resources.ResourceManager.GetObject(Ligand.Text), System.Drawing.Image)
-        ' This path is guarded by the solvent selection, not the temperature, so Temp.Text must
-        ' still hold a number.
-        If Solvent.SelectedIndex > -1 Then
+        ' This path needs a solvent and a number in the temperature box.
+        If Solvent.SelectedIndex > -1 And IsNumeric(Temp.Text) Then
             kact0.Text = Format((Table_ATRP(LigandNum * 3, InitiatorNum) * ((Temp.Text - 25) / 15 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 0)) / Table_SolventEffect(2, 0), "Scientific")
             kdeact0.Text = Format((Table_ATRP(LigandNum * 3 + 1, InitiatorNum) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 1)) / Table_SolventEffect(2, 1), "Scientific")
             KATRP0.Text = Format((Table_ATRP(LigandNum * 3 + 2, InitiatorNum) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 2)) / Table_SolventEffect(2, 2), "Scientific")
@@ -235,7 +240,9 @@ Partial Public Class ATRPHQ
         InitiatorPic.Image = CType(My.Resources.ResourceManager.GetObject(Initiator.Text), System.Drawing.Image)
 
         ' The same ki selection as in the monomer handler. Both copies must stay in step.
-        If Monomer.Text = "St" And (Initiator.Text = "PECl" Or Initiator.Text = "PEBr") Then
+        If Not IsNumeric(Temp.Text) Then
+
+        ElseIf Monomer.Text = "St" And (Initiator.Text = "PECl" Or Initiator.Text = "PEBr") Then
             ki.Text = Format(2.7183 ^ (Table_ki(0, 6) - (Table_ki(0, 7) * 1000 / 8.314 / (Temp.Text + 273.15))), "Scientific")
 
         ElseIf Monomer.Text = "St" And (Initiator.Text = "MClP" Or Initiator.Text = "MBrP") Then
@@ -263,7 +270,7 @@ Partial Public Class ATRPHQ
             ki.Text = Format(2.7183 ^ (Table_ki(2, 2) - (Table_ki(2, 3) * 1000 / 8.314 / (Temp.Text + 273.15))), "Scientific")
 
         End If
-        If Solvent.SelectedIndex > -1 Then
+        If Solvent.SelectedIndex > -1 And IsNumeric(Temp.Text) Then
             kact0.Text = Format((Table_ATRP(LigandNum * 3, InitiatorNum) * ((Temp.Text - 25) / 15 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 0)) / Table_SolventEffect(2, 0), "Scientific")
             kdeact0.Text = Format((Table_ATRP(LigandNum * 3 + 1, InitiatorNum) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 1)) / Table_SolventEffect(2, 1), "Scientific")
             KATRP0.Text = Format((Table_ATRP(LigandNum * 3 + 2, InitiatorNum) * ((Temp.Text - 25) / 30 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 2)) / Table_SolventEffect(2, 2), "Scientific")

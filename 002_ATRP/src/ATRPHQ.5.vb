@@ -113,9 +113,8 @@ Partial Public Class ATRPHQ
         End If
     End Sub
     ''' <summary>
-    ''' Same as the temperature handler, except that kdc and ki are not recomputed. Once a solvent
-    ''' is chosen, Temp.Text must convert with CDbl, even though only the kp line checks
-    ''' Temp.SelectedIndex.
+    ''' Same as the temperature handler, except that kdc and ki are not recomputed. A temperature
+    ''' box that holds no number leaves every value as it was.
     ''' </summary>
     Private Sub Solvent_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Solvent.SelectedIndexChanged
         Dim DNP As Integer = Monomer.SelectedIndex
@@ -156,11 +155,11 @@ Partial Public Class ATRPHQ
             Ep = 22
             DAI = 17
         End If
-        If Temp.SelectedIndex > -1 Then
+        If Temp.SelectedIndex > -1 And IsNumeric(Temp.Text) Then
             kp.Text = Format(2.7183 ^ (Ap - Ep * 1000 / 8.314 / (CDbl(Temp.Text) + 273.15)), "Scientific")
         End If
 
-        If Solvent.SelectedIndex > -1 Then
+        If Solvent.SelectedIndex > -1 And IsNumeric(Temp.Text) Then
 
 
             kact0.Text = Format(Table_ATRP(DNL * 3, DNI) * ((CDbl(Temp.Text) - 25) / 15 + 1) * Table_SolventEffect(Solvent.SelectedIndex, 0) / Table_SolventEffect(2, 0), "Scientific")
@@ -358,9 +357,9 @@ Partial Public Class ATRPHQ
             LigandCAS.Text = Table_ligand(CLigand.SelectedIndex, 4)
         End If
 
-        ' The check rules out only Nothing, not empty text. Every field read here must convert
-        ' with CDbl, including MonomerDensity, MonomerMW and the ligand's MW and density.
-        If Not LigandRatio.Text Is Nothing And Not MonomerRatio.Text Is Nothing And Not MonomerAmount.Text Is Nothing Then
+        ' The amount waits for numbers in the ratio and amount boxes; MonomerDensity, MonomerMW
+        ' and the ligand's MW and density must hold numbers too.
+        If IsNumeric(LigandRatio.Text) And IsNumeric(MonomerRatio.Text) And IsNumeric(MonomerAmount.Text) Then
             ' Monomer moles are amount * density / MW, scaled by LigandRatio / MonomerRatio, then
             ' turned back into a volume with MW / density. Example: monomer amount 10, density
             ' 0.906 and MW 104.15 give 0.0870 mol. At 1:100 that is 0.000870 mol, and a ligand of
@@ -369,7 +368,7 @@ Partial Public Class ATRPHQ
         End If
         CLigandPic.Image = My.Resources.ResourceManager.GetObject(CLigand.Text)
 
-        If MonomerConc.Text IsNot Nothing Then
+        If IsNumeric(MonomerConc.Text) And IsNumeric(LigandRatio.Text) And IsNumeric(MonomerRatio.Text) Then
             ' Monomer concentration times the molar ratio, times 1000. For example, MonomerConc 5
             ' with a ratio of 1 to 200 gives 25.00000.
             LigandConc.Text = Format(CDbl(MonomerConc.Text) * CDbl(LigandRatio.Text) / CDbl(MonomerRatio.Text) * 1000, "0.00000")
@@ -388,13 +387,12 @@ Partial Public Class ATRPHQ
 
 
         End If
-        If Not InitiatorRatio.Text Is Nothing And Not MonomerRatio.Text Is Nothing And Not MonomerAmount.Text Is Nothing Then
-            ' Same volume formula as the ligand amount, using the initiator's MW and density. The
-            ' same CDbl requirements apply.
+        If IsNumeric(InitiatorRatio.Text) And IsNumeric(MonomerRatio.Text) And IsNumeric(MonomerAmount.Text) Then
+            ' Same volume formula as the ligand amount, using the initiator's MW and density.
             InitiatorAmount.Text = Format(CDbl(InitiatorMW.Text) / CDbl(InitiatorDensity.Text) * (CDbl(InitiatorRatio.Text) / CDbl(MonomerRatio.Text)) * (CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text)), "0.00000")
         End If
 
-        If MonomerConc.Text IsNot Nothing Then
+        If IsNumeric(MonomerConc.Text) And IsNumeric(InitiatorRatio.Text) And IsNumeric(MonomerRatio.Text) Then
             InitiatorConc.Text = Format(CDbl(MonomerConc.Text) * CDbl(InitiatorRatio.Text) / CDbl(MonomerRatio.Text) * 1000, "0.00000")
         End If
         ' Set after the calculations, so a failed conversion above leaves the previous picture in
@@ -414,13 +412,13 @@ Partial Public Class ATRPHQ
 
         End If
 
-        If Not RARatio.Text Is Nothing And Not MonomerRatio.Text Is Nothing And Not MonomerAmount.Text Is Nothing Then
+        If IsNumeric(RARatio.Text) And IsNumeric(MonomerRatio.Text) And IsNumeric(MonomerAmount.Text) Then
             ' Same volume formula again, with the RA's MW and density. No picture is shown for
             ' this reagent.
             RAAmount.Text = Format(CDbl(RAMW.Text) / CDbl(RADensity.Text) * (CDbl(RARatio.Text) / CDbl(MonomerRatio.Text)) * (CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text)), "0.00000")
         End If
 
-        If MonomerConc.Text IsNot Nothing Then
+        If IsNumeric(MonomerConc.Text) And IsNumeric(RARatio.Text) And IsNumeric(MonomerRatio.Text) Then
             RAConc.Text = Format(CDbl(MonomerConc.Text) * CDbl(RARatio.Text) / CDbl(MonomerRatio.Text) * 1000, "0.00000")
         End If
 

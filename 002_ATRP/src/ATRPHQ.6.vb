@@ -18,12 +18,16 @@ Partial Public Class ATRPHQ
         ' and clears the picture.
         CMonomerPic.Image = My.Resources.ResourceManager.GetObject(CMonomer.Text)
 
-        ' This runs even with no selection. Every box read must hold a number or CDbl throws.
+        ' This runs even with no selection, once the amount and ratio boxes hold numbers.
         ' Example: 10 × 0.9 / 100 shows as 0.09000.
-        MonomerConc.Text = Format(CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text), "0.00000")
+        If IsNumeric(MonomerAmount.Text) Then
+            MonomerConc.Text = Format(CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text), "0.00000")
+        End If
         ' Target MW sums each monomer's MW times its ratio to initiator. Example: 100 × 200/1 + 50
         ' × 100/1 = 25000.
-        MolecularWeight2.Text = CDbl(MonomerMW.Text) * (CDbl(MonomerRatio.Text) / CDbl(InitiatorRatio.Text)) + CDbl(Monomer2MW.Text) * (CDbl(Monomer2Ratio.Text) / CDbl(InitiatorRatio.Text))
+        If IsNumeric(MonomerRatio.Text) And IsNumeric(InitiatorRatio.Text) And IsNumeric(Monomer2Ratio.Text) Then
+            MolecularWeight2.Text = CDbl(MonomerMW.Text) * (CDbl(MonomerRatio.Text) / CDbl(InitiatorRatio.Text)) + CDbl(Monomer2MW.Text) * (CDbl(Monomer2Ratio.Text) / CDbl(InitiatorRatio.Text))
+        End If
     End Sub
     Private Sub Catalyst_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Catalyst.SelectedIndexChanged
         If Catalyst.SelectedIndex > -1 Then
@@ -34,12 +38,11 @@ Partial Public Class ATRPHQ
             CatCAS.Text = Table_Cat(Catalyst.SelectedIndex, 4)
         End If
 
-        ' Text of a WinForms box is an empty string, not Nothing, so every field used below still
-        ' needs numeric text.
-        If Not CatRatio.Text Is Nothing And Not MonomerRatio.Text Is Nothing And Not MonomerAmount.Text Is Nothing Then
+        ' Each amount waits for numbers in the ratio and amount boxes that it reads.
+        If IsNumeric(CatRatio.Text) And IsNumeric(MonomerRatio.Text) And IsNumeric(MonomerAmount.Text) Then
             CatAmount.Text = Format(CDbl(CatMW.Text) * (CDbl(CatRatio.Text) / CDbl(MonomerRatio.Text)) * (CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text)), "0.00000")
         End If
-        If MonomerConc.Text IsNot Nothing Then
+        If IsNumeric(MonomerConc.Text) And IsNumeric(CatRatio.Text) And IsNumeric(MonomerRatio.Text) Then
             ' Example: 0.09 × 1/100 × 1000 = 0.90000; the 1000 scales to the thousandfold unit.
             CatConc.Text = Format(CDbl(MonomerConc.Text) * CDbl(CatRatio.Text) / CDbl(MonomerRatio.Text) * 1000, "0.00000")
         End If
@@ -54,10 +57,10 @@ Partial Public Class ATRPHQ
             Cat2CAS.Text = Table_Cat2(Catalyst2.SelectedIndex, 4)
         End If
 
-        If Not Cat2Ratio.Text Is Nothing And Not MonomerRatio.Text Is Nothing And Not MonomerAmount.Text Is Nothing Then
+        If IsNumeric(Cat2Ratio.Text) And IsNumeric(MonomerRatio.Text) And IsNumeric(MonomerAmount.Text) Then
             Cat2Amount.Text = Format(CDbl(Cat2MW.Text) * (CDbl(Cat2Ratio.Text) / CDbl(MonomerRatio.Text)) * (CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text)), "0.00000")
         End If
-        If MonomerConc.Text IsNot Nothing Then
+        If IsNumeric(MonomerConc.Text) And IsNumeric(Cat2Ratio.Text) And IsNumeric(MonomerRatio.Text) Then
             Cat2Conc.Text = Format(CDbl(MonomerConc.Text) * CDbl(Cat2Ratio.Text) / CDbl(MonomerRatio.Text) * 1000, "0.00000")
         End If
     End Sub
@@ -255,20 +258,24 @@ Partial Public Class ATRPHQ
         ' an exception.
         InitiatorRatio.Text = 0
 
-        If Not MacroRatio.Text Is Nothing And Not MacroMW.Text Is Nothing And Not MonomerRatio.Text Is Nothing And Not MonomerAmount.Text Is Nothing Then
+        If IsNumeric(MacroRatio.Text) And IsNumeric(MacroMW.Text) And IsNumeric(MonomerRatio.Text) And IsNumeric(MonomerAmount.Text) Then
             MacroAmount.Text = Format(CDbl(MacroMW.Text) * (CDbl(MacroRatio.Text) / CDbl(MonomerRatio.Text)) * (CDbl(MonomerAmount.Text) * CDbl(MonomerDensity.Text) / CDbl(MonomerMW.Text)), "0.00000")
         End If
-        If MonomerConc.Text IsNot Nothing Then
+        If IsNumeric(MonomerConc.Text) And IsNumeric(MacroRatio.Text) And IsNumeric(MonomerRatio.Text) Then
             MacroConc.Text = Format(CDbl(MonomerConc.Text) * CDbl(MacroRatio.Text) / CDbl(MonomerRatio.Text) * 1000, "0.00000")
         End If
     End Sub
     Private Sub Conversion_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Conversion.SelectedIndexChanged
         ' A zero InitiatorRatio, as set by Button4, selects the macroinitiator formula. Otherwise
-        ' the zero would become a divisor.
-        If CDbl(InitiatorRatio.Text) = 0 Then
+        ' the zero would become a divisor. Mn waits for numbers in the ratio boxes that it reads.
+        If Not (IsNumeric(InitiatorRatio.Text) And IsNumeric(MonomerRatio.Text)) Then
+
+        ElseIf CDbl(InitiatorRatio.Text) = 0 Then
             ' Example: 50% conversion, MW 100, ratio 200:1 and MacroMW 5000 give 0.5 × 100 × 200 +
             ' 5000 = 15000.
-            MolecularWeight.Text = CDbl(Conversion.Text) / 100 * CDbl(MonomerMW.Text) * CDbl(MonomerRatio.Text) / CDbl(MacroRatio.Text) + CDbl(MacroMW.Text)
+            If IsNumeric(MacroRatio.Text) And IsNumeric(MacroMW.Text) Then
+                MolecularWeight.Text = CDbl(Conversion.Text) / 100 * CDbl(MonomerMW.Text) * CDbl(MonomerRatio.Text) / CDbl(MacroRatio.Text) + CDbl(MacroMW.Text)
+            End If
         Else
             MolecularWeight.Text = CDbl(Conversion.Text) / 100 * CDbl(MonomerMW.Text) * CDbl(MonomerRatio.Text) / CDbl(InitiatorRatio.Text)
         End If
@@ -285,8 +292,12 @@ Partial Public Class ATRPHQ
             Monomer2CAS.Text = Table_monomer(CMonomer2.SelectedIndex, 4)
         End If
         CMonomer2Pic.Image = My.Resources.ResourceManager.GetObject(CMonomer2.Text)
-        Monomer2Conc.Text = Format(CDbl(Monomer2Amount.Text) * CDbl(Monomer2Density.Text) / CDbl(Monomer2MW.Text), "0.00000")
-        MolecularWeight2.Text = CDbl(MonomerMW.Text) * (CDbl(MonomerRatio.Text) / CDbl(InitiatorRatio.Text)) + CDbl(Monomer2MW.Text) * (CDbl(Monomer2Ratio.Text) / CDbl(InitiatorRatio.Text))
+        If IsNumeric(Monomer2Amount.Text) Then
+            Monomer2Conc.Text = Format(CDbl(Monomer2Amount.Text) * CDbl(Monomer2Density.Text) / CDbl(Monomer2MW.Text), "0.00000")
+        End If
+        If IsNumeric(MonomerRatio.Text) And IsNumeric(InitiatorRatio.Text) And IsNumeric(Monomer2Ratio.Text) Then
+            MolecularWeight2.Text = CDbl(MonomerMW.Text) * (CDbl(MonomerRatio.Text) / CDbl(InitiatorRatio.Text)) + CDbl(Monomer2MW.Text) * (CDbl(Monomer2Ratio.Text) / CDbl(InitiatorRatio.Text))
+        End If
     End Sub
     ''' <summary>
     ''' f10 and f20 keep f1 + f2 = 1 by setting each other. The cycle ends once a written text

@@ -62,6 +62,32 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CalculatorFillsTheReagentsButLeavesTheAmountsWhileARatioOrAmountBoxIsEmpty()
+        main.Kinetics.SelectedTab = main.Calculator
+        main.MonomerRatio.Text = ""
+        main.MonomerAmount.Text = ""
+        main.CMonomer.SelectedItem = "St"
+        main.CMonomer2.SelectedItem = "MMA"
+        main.Catalyst.SelectedItem = "Cu(I)Br98%"
+        main.Catalyst2.SelectedItem = "Cu(II)Br2"
+        main.CLigand.SelectedItem = "PMDETA"
+        main.CInitiator.SelectedItem = "EtBriB"
+        main.RA.SelectedItem = "AscA"
+        main.Button4.PerformClick()
+        main.Conversion.SelectedItem = "50"
+
+        Assert.Equal({"104.15", "100.12", "173.3", "195.06", "50-81-7"}, {main.MonomerMW.Text, main.Monomer2MW.Text, main.LigandMW.Text, main.InitiatorMW.Text, main.RACAS.Text})
+        Assert.Equal({"1", "0", "1"}, {main.MonomerConc.Text, main.MolecularWeight.Text, main.MolecularWeight2.Text})
+        Assert.Equal({"", "", "", "", "", ""}, {main.CatAmount.Text, main.Cat2Amount.Text, main.LigandAmount.Text, main.InitiatorAmount.Text, main.RAAmount.Text, main.MacroAmount.Text})
+        Assert.Equal({"", "", "", "", "", ""}, {main.CatConc.Text, main.Cat2Conc.Text, main.LigandConc.Text, main.InitiatorConc.Text, main.RAConc.Text, main.MacroConc.Text})
+
+        main.MonomerRatio.Text = "200"
+        main.LigandRatio.Text = ""
+        main.CLigand.SelectedItem = "TPMA"
+        Assert.Equal({"", ""}, {main.LigandAmount.Text, main.LigandConc.Text})
+    End Sub
+
+    <Fact>
     Public Sub ConversionGivesMnByTheInitiatorOrTheMacroinitiatorBranch()
         main.CMonomer.SelectedItem = "St"
         main.Conversion.SelectedItem = "50"
@@ -99,6 +125,27 @@ Public Class MainWindowTests
         main.Solvent.SelectedItem = "DMSO"
         Assert.Equal({"1.56E+01", "1.69E+07", "1.76E-06"}, {main.kact0.Text, main.kdeact0.Text, main.KATRP0.Text})
         Assert.Equal({"1.56E+01", "1.69E+07", "1.76E-06"}, {main.kact.Text, main.kdeact.Text, main.KATRP.Text})
+    End Sub
+
+    <Fact>
+    Public Sub RateConstantsWaitForANumberInTheTemperatureBoxAndASolvent()
+        main.Monomer.SelectedItem = "St"
+        main.Ligand.SelectedItem = "PMDETA"
+        main.Initiator.SelectedItem = "PEBr"
+        main.Temp.SelectedItem = "90"
+        main.Solvent.SelectedItem = "MeCN"
+
+        main.Temp.Text = ""
+        main.Ligand.SelectedItem = "TPMA"
+        main.Initiator.SelectedItem = "PECl"
+        main.Monomer.SelectedItem = "MMA"
+        main.Solvent.SelectedItem = "DMSO"
+        Assert.Equal({"1.18E+03", "1.69E+04", "4.69E-01", "4.69E-01"}, {main.kp.Text, main.ki.Text, main.kact0.Text, main.kact.Text})
+
+        main.Solvent.SelectedIndex = -1
+        main.Temp.SelectedItem = "60"
+        main.Monomer.SelectedItem = "St"
+        Assert.Equal({"4.40E+02", "4.69E-01"}, {main.kp.Text, main.kact.Text})
     End Sub
 
     <Fact>
