@@ -302,13 +302,13 @@ Partial Public Class ATRPHQ
     ''' <summary>
     ''' f10 and f20 keep f1 + f2 = 1 by setting each other. The cycle ends once a written text
     ''' matches the current one, because Text raises TextChanged only on a change. An empty or
-    ''' non-numeric box makes CDbl throw.
+    ''' non-numeric box leaves the other one as it is.
     ''' </summary>
     Private Sub f1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles f10.TextChanged
-        f20.Text = 1 - CDbl(f10.Text)
+        If IsNumeric(f10.Text) Then f20.Text = 1 - CDbl(f10.Text)
     End Sub
     Private Sub f2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles f20.TextChanged
-        f10.Text = 1 - CDbl(f20.Text)
+        If IsNumeric(f20.Text) Then f10.Text = 1 - CDbl(f20.Text)
     End Sub
     Private Sub CoMonomer1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CoMonomer1.SelectedIndexChanged
         CoMonomer1Pic.Image = My.Resources.ResourceManager.GetObject(CoMonomer1.Text)
@@ -319,11 +319,11 @@ Partial Public Class ATRPHQ
             r2.Text = table_ReactivityRatio(CoMonomer1.SelectedIndex, CoMonomer2.SelectedIndex)
         End If
 
-        ' r1 and r2 are compared with 1 after implicit conversion from text, so empty ratio boxes
-        ' throw. When both are below 1 this gives the azeotropic feed fraction f1 = (1 − r2)/(2 −
+        ' r1 and r2 are compared with 1 after implicit conversion from text, once both boxes hold
+        ' numbers. When both are below 1 this gives the azeotropic feed fraction f1 = (1 − r2)/(2 −
         ' r1 − r2). Example: r1 = 0.5 and r2 = 0.2 give Temp = 0.8/0.5 = 1.6, so f1 = 1.6/2.6 ≈
         ' 0.615. Otherwise both boxes are cleared.
-        If r1.Text < 1 And r2.Text < 1 Then
+        If IsNumeric(r1.Text) AndAlso IsNumeric(r2.Text) AndAlso r1.Text < 1 AndAlso r2.Text < 1 Then
             Dim Temp As Double = (1 - CDbl(r2.Text)) / (1 - CDbl(r1.Text))
             APMonomer1.Text = Temp / (1 + Temp)
             APMonomer2.Text = 1 - CDbl(APMonomer1.Text)

@@ -13,9 +13,9 @@ Partial Public Class ATRPHQ
             r2.Text = table_ReactivityRatio(CoMonomer1.SelectedIndex, CoMonomer2.SelectedIndex)
         End If
 
-        ' An azeotrope exists only when both ratios are below 1. For example, r1 = 0.5 and r2 =
-        ' 0.25 give rr = 1.5, so the azeotrope is 0.6 / 0.4.
-        If (CType(r1.Text, Double) < 1) And (CType(r2.Text, Double) < 1) Then
+        ' An azeotrope exists only when both ratio boxes hold numbers below 1. For example, r1 =
+        ' 0.5 and r2 = 0.25 give rr = 1.5, so the azeotrope is 0.6 / 0.4.
+        If IsNumeric(r1.Text) AndAlso IsNumeric(r2.Text) AndAlso (CType(r1.Text, Double) < 1) AndAlso (CType(r2.Text, Double) < 1) Then
             Dim rr As Double = (1 - CType(r2.Text, Double)) / (1 - CType(r1.Text, Double))
             APMonomer1.Text = rr / (1 + rr)
             APMonomer2.Text = 1 - CType(APMonomer1.Text, Double)
@@ -27,6 +27,8 @@ Partial Public Class ATRPHQ
     End Sub
 
     Private Sub CopolymerizationPlots_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CopolymerizationPlots.Click
+        ' The plots need numbers in the r1, r2, f1 and f2 boxes.
+        If Not (IsNumeric(r1.Text) And IsNumeric(r2.Text) And IsNumeric(f10.Text) And IsNumeric(f20.Text)) Then Exit Sub
         Dim xlapp As New Excel.Application
         xlapp.Visible = True
         Dim xlbook As Excel.Workbook

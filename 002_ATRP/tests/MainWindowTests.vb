@@ -164,6 +164,20 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub CopolymerizationWaitsForNumbersInTheRatioAndFractionBoxes()
+        main.Kinetics.SelectedTab = main.Copolymerization
+        main.r1.Text = ""
+        main.CoMonomer1.SelectedItem = "St"
+        main.CoMonomer1.SelectedIndex = -1
+        main.CoMonomer2.SelectedItem = "MMA"
+        Assert.Equal({"", ""}, {main.APMonomer1.Text, main.APMonomer2.Text})
+
+        main.f10.Text = ""
+        Assert.Equal("0.2", main.f20.Text)
+        Assert.Empty(PrintedBy(Sub() main.CopolymerizationPlots.PerformClick()))
+    End Sub
+
+    <Fact>
     Public Sub EachContactButtonFillsTheWholeCard()
         main.Kinetics.SelectedTab = main.ContactUs
         Dim card = Function() {main.Title.Text, main.Company.Text, main.Address.Text, main.Phone.Text, main.FAX.Text, main.Email.Text, main.Website.Text}
