@@ -144,7 +144,7 @@ Partial Public Class ATRPHQ
             Dim mlarray As MathWorks.MATLAB.NET.Arrays.MWNumericArray
 
             ' The element order and count (14 here, 17 below) are the argument layout the compiled
-            ' routines read. kps is deliberately passed twice.
+            ' routines read.
             If (NormalATRP.Checked = True) Then
                 values1(0) = pXr
                 values1(1) = M0s
@@ -153,7 +153,7 @@ Partial Public Class ATRPHQ
                 values1(4) = ratioL
                 values1(5) = pKp
                 values1(6) = XIm
-                values1(7) = kps
+                values1(7) = kis
                 values1(8) = kacts
                 values1(9) = kdeacts
                 values1(10) = kps
@@ -177,7 +177,7 @@ Partial Public Class ATRPHQ
                 values2(5) = ratioL
                 values2(6) = pKp
                 values2(7) = XIm
-                values2(8) = kps
+                values2(8) = kis
                 values2(9) = kacts
                 values2(10) = kdeacts
                 values2(11) = kps

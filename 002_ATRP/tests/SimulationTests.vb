@@ -45,6 +45,15 @@ Public Class SimulationTests
     End Sub
 
     <Fact>
+    Public Sub WithKiZeroNoChainStartsInNormalOrReverseAtrp()
+        main.ki.Text = "0"
+
+        Assert.Equal(0.0, SimulatedRows()(10)(1), 3)
+        main.ReverseATRP.Checked = True
+        Assert.Equal(0.0, SimulatedRows()(10)(1), 3)
+    End Sub
+
+    <Fact>
     Public Sub AnEmptyRateConstantPrintsTheErrorAndClearsTheLoadingPicture()
         main.kact.Text = ""
 
