@@ -196,7 +196,7 @@ Partial Public Class ATRPHQ
         myxAxis = Chart1.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
         With myxAxis
             .HasTitle = True
-            .AxisTitle.Text = "ln([M]0/[M])"
+            .AxisTitle.Text = "Conversion (%)"
         End With
 
         myyAxis = Chart1.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)

@@ -48,6 +48,7 @@ Public Class PlotTests
         Assert.Equal("""Series1"": " & points(times, conversions, 0), series("Sheet1 Chart 1 series 1"))
         Assert.Equal("""Series1"": " & points(conversions, mns, 0), series("Sheet1 Chart 2 series 1"))
         Assert.Equal("""Series1"": " & points(conversions, pdis, 1), series("Sheet1 Chart 3 series 1"))
+        Assert.Contains("Sheet1 Chart 1 value axis title: Conversion (%)", printed)
         Assert.Contains("Sheet1 Chart 3 value axis title: PDI", printed)
     End Sub
 
