@@ -1,8 +1,8 @@
 Public Class Form1
 
     Private Sub LoginOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LoginOK.Click
-        ' Only the exact text "atrp" opens the two main forms, then closes this form.
-        If LoginPsw2.Text = "atrp" Then
+        ' Only the password of the settings opens the two main forms, then closes this form.
+        If LoginPsw2.Text = My.Settings.Password Then
             AboutATRP.Show()
             ATRPHQ.Show()
             Me.Close()

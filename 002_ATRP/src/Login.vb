@@ -2,7 +2,7 @@ Public Class Login
 
     Private Sub OK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK.Click
         ' A match only closes this dialog and opens no other form.
-        If LoginPsw.Text = "atrp" Then
+        If LoginPsw.Text = My.Settings.Password Then
             Me.Close()
         Else
             MsgBox("Invalid password. Please try again.")

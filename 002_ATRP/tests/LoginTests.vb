@@ -40,6 +40,26 @@ Public Class LoginTests
     End Sub
 
     <Fact>
+    Public Sub ThePasswordIsTheOneInTheSettings()
+        Dim settings = Global.ATRP.My.MySettings.Default
+        settings("Password") = "styrene"
+        Try
+            Dim login As New Form1()
+            login.Show()
+            login.LoginPsw2.Text = "atrp"
+            Dim messages = MessagesShownBy(Sub() login.LoginOK.PerformClick())
+            Assert.Equal({"Invalid password. Please try again."}, messages)
+            login.LoginPsw2.Text = "styrene"
+            login.LoginOK.PerformClick()
+
+            Assert.Contains(GetType(ATRPHQ), OpenForms().Select(Function(f) f.GetType()))
+        Finally
+            settings("Password") = "atrp"
+            CloseAllForms()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CancelClosesTheLogin()
         Dim login As New Form1()
         login.Show()

@@ -54,6 +54,15 @@ Namespace My
                 Me(CStr("normal")) = value
             End Set
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("atrp")>  _
+        Public ReadOnly Property Password() As String
+            Get
+                Return CType(Me(CStr("Password")),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
