@@ -197,9 +197,10 @@ Partial Public Class ATRPHQ
 
             Console.ReadLine()
         Catch e1 As System.Exception
-            ' On failure, the loading image is cleared; on success, it stays.
+            ' On failure, the loading image is cleared and the error shown; on success, it stays.
             Console.WriteLine("Error: {0}", e1)
             LoadingPic.Image = Nothing
+            MsgBox("Error: " & e1.Message)
         End Try
 
     End Sub

@@ -57,7 +57,7 @@ Public Class SimulationTests
     Public Sub AnEmptyRateConstantPrintsTheErrorAndClearsTheLoadingPicture()
         main.kact.Text = ""
 
-        Dim printed = PrintedBy(Sub() main.Simulation.PerformClick())
+        Dim printed = PrintedBy(Sub() MessagesShownBy(Sub() main.Simulation.PerformClick()))
 
         Assert.StartsWith("Error:", printed.First())
         Assert.Null(main.LoadingPic.Image)
