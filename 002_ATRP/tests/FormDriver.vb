@@ -65,6 +65,15 @@ Public MustInherit Class MainWindowTest
         main.Show()
     End Sub
 
+    ''' <summary>The Kinetics conditions St, PMDETA, PEBr, 90 °C and MeCN, each picked in turn.</summary>
+    Protected Sub PickStyreneWithPmdetaAndPebrAt90InMeCN()
+        main.Monomer.SelectedItem = "St"
+        main.Ligand.SelectedItem = "PMDETA"
+        main.Initiator.SelectedItem = "PEBr"
+        main.Temp.SelectedItem = "90"
+        main.Solvent.SelectedItem = "MeCN"
+    End Sub
+
     Public Sub Dispose() Implements IDisposable.Dispose
         CloseAllForms()
     End Sub

@@ -112,11 +112,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub RateConstantsFollowMonomerLigandInitiatorTemperatureAndSolvent()
-        main.Monomer.SelectedItem = "St"
-        main.Ligand.SelectedItem = "PMDETA"
-        main.Initiator.SelectedItem = "PEBr"
-        main.Temp.SelectedItem = "90"
-        main.Solvent.SelectedItem = "MeCN"
+        PickStyreneWithPmdetaAndPebrAt90InMeCN()
 
         Assert.Equal({"1.18E+03", "1.69E+04", "3.91E-04"}, {main.kp.Text, main.ki.Text, main.kdc.Text})
         Assert.Equal({"4.69E-01", "8.55E+06", "1.05E-07"}, {main.kact0.Text, main.kdeact0.Text, main.KATRP0.Text})
@@ -129,11 +125,7 @@ Public Class MainWindowTests
 
     <Fact>
     Public Sub RateConstantsWaitForANumberInTheTemperatureBoxAndASolvent()
-        main.Monomer.SelectedItem = "St"
-        main.Ligand.SelectedItem = "PMDETA"
-        main.Initiator.SelectedItem = "PEBr"
-        main.Temp.SelectedItem = "90"
-        main.Solvent.SelectedItem = "MeCN"
+        PickStyreneWithPmdetaAndPebrAt90InMeCN()
 
         main.Temp.Text = ""
         main.Ligand.SelectedItem = "TPMA"

@@ -6,11 +6,7 @@ Public Class SimulationTests
 
     Public Sub New()
         main.Kinetics.SelectedTab = main.KineticData
-        main.Monomer.SelectedItem = "St"
-        main.Ligand.SelectedItem = "PMDETA"
-        main.Initiator.SelectedItem = "PEBr"
-        main.Temp.SelectedItem = "90"
-        main.Solvent.SelectedItem = "MeCN"
+        PickStyreneWithPmdetaAndPebrAt90InMeCN()
         main.DPth.SelectedItem = "20"
     End Sub
 
