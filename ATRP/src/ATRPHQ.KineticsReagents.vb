@@ -18,7 +18,7 @@ Partial Public Class ATRPHQ
     ''' </summary>
     Private Sub Monomer_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Monomer.SelectedIndexChanged
         ''''''''''Set initial values''''''''''
-        Dim As16InitKP, As16InitKP0 As System.Int16
+        Dim Ap, Ep As System.Int16
 
 
         Dim MonomerNum As Integer = Monomer.SelectedIndex
@@ -43,28 +43,28 @@ Partial Public Class ATRPHQ
             ' this monomer. kact, kdeact and KATRP read that column, while the fields ending in 0
             ' read the selected initiator's column. For an unlisted monomer, both constants stay
             ' 0, which makes kp show 1.00E+00.
-            As16InitKP = 18
-            As16InitKP0 = 33
+            Ap = 18
+            Ep = 33
             InitiatorNum2 = 12
 
         ElseIf Monomer.Text = "MMA" Then
-            As16InitKP = 15
-            As16InitKP0 = 22
+            Ap = 15
+            Ep = 22
             InitiatorNum2 = 17
 
         ElseIf Monomer.Text = "MA" Then
-            As16InitKP = 17
-            As16InitKP0 = 18
+            Ap = 17
+            Ep = 18
             InitiatorNum2 = 13
 
         ElseIf Monomer.Text = "nBA" Then
-            As16InitKP = 17
-            As16InitKP0 = 18
+            Ap = 17
+            Ep = 18
             InitiatorNum2 = 9
 
         ElseIf Monomer.Text = "HEMA" Then
-            As16InitKP = 16
-            As16InitKP0 = 22
+            Ap = 16
+            Ep = 22
             InitiatorNum2 = 17
 
         End If
@@ -75,7 +75,7 @@ Partial Public Class ATRPHQ
             ' kp = e^(A - Ea*1000/8.314/T), with Ea in kJ/mol and T in Kelvin from the Celsius
             ' entry. For St at 60 °C: 33000/8.314/333.15 = 11.91, and e^(18 - 11.91) ≈ 4.4E2. The
             ' inner format rounds to two significant figures before display.
-            kp.Text = Format(Format(2.7183 ^ (As16InitKP - (As16InitKP0 * 1000 / 8.314 / (Temp.Text + 273.15))), "0.0E0"), "Scientific")
+            kp.Text = Format(Format(2.7183 ^ (Ap - (Ep * 1000 / 8.314 / (Temp.Text + 273.15))), "0.0E0"), "Scientific")
             ' The three below need a solvent's row of Table_SolventEffect.
             If Solvent.SelectedIndex > -1 Then
                 ' The kact temperature factor is 1 at 25 °C and grows by 1 every 15 °C, so 55 °C
@@ -127,7 +127,7 @@ Partial Public Class ATRPHQ
     ''' </summary>
     Private Sub Ligand_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ligand.SelectedIndexChanged
 
-        Dim As16InitKP, As16InitKP0 As System.Int16
+        Dim Ap, Ep As System.Int16
 
         Dim MonomerNum As Integer = Monomer.SelectedIndex
         Dim LigandNum As Integer = Ligand.SelectedIndex
@@ -147,28 +147,28 @@ Partial Public Class ATRPHQ
         End If
         ''''''Import Parameters for Polymerization''''''''''
         If Monomer.Text = "St" Then
-            As16InitKP = 18
-            As16InitKP0 = 33
+            Ap = 18
+            Ep = 33
             InitiatorNum2 = 12
 
         ElseIf Monomer.Text = "MMA" Then
-            As16InitKP = 15
-            As16InitKP0 = 22
+            Ap = 15
+            Ep = 22
             InitiatorNum2 = 17
 
         ElseIf Monomer.Text = "MA" Then
-            As16InitKP = 17
-            As16InitKP0 = 18
+            Ap = 17
+            Ep = 18
             InitiatorNum2 = 13
 
         ElseIf Monomer.Text = "nBA" Then
-            As16InitKP = 17
-            As16InitKP0 = 18
+            Ap = 17
+            Ep = 18
             InitiatorNum2 = 9
 
         ElseIf Monomer.Text = "HEMA" Then
-            As16InitKP = 16
-            As16InitKP0 = 22
+            Ap = 16
+            Ep = 22
             InitiatorNum2 = 17
 
         End If
@@ -191,7 +191,7 @@ Partial Public Class ATRPHQ
     ''' </summary>
     Private Sub Initiator_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Initiator.SelectedIndexChanged
 
-        Dim As16InitKP, As16InitKP0 As System.Int16
+        Dim Ap, Ep As System.Int16
 
         Dim MonomerNum As Integer = Monomer.SelectedIndex
         Dim LigandNum As Integer = Ligand.SelectedIndex
@@ -211,28 +211,28 @@ Partial Public Class ATRPHQ
         End If
         ''''''Import Parameters for Polymerization''''''''''
         If Monomer.Text = "St" Then
-            As16InitKP = 18
-            As16InitKP0 = 33
+            Ap = 18
+            Ep = 33
             InitiatorNum2 = 12
 
         ElseIf Monomer.Text = "MMA" Then
-            As16InitKP = 15
-            As16InitKP0 = 22
+            Ap = 15
+            Ep = 22
             InitiatorNum2 = 17
 
         ElseIf Monomer.Text = "MA" Then
-            As16InitKP = 17
-            As16InitKP0 = 18
+            Ap = 17
+            Ep = 18
             InitiatorNum2 = 13
 
         ElseIf Monomer.Text = "nBA" Then
-            As16InitKP = 17
-            As16InitKP0 = 18
+            Ap = 17
+            Ep = 18
             InitiatorNum2 = 9
 
         ElseIf Monomer.Text = "HEMA" Then
-            As16InitKP = 16
-            As16InitKP0 = 22
+            Ap = 16
+            Ep = 22
             InitiatorNum2 = 17
 
         End If
