@@ -91,37 +91,37 @@ Partial Public Class ATRPHQ
 
         ' The value axis carries composition from 0 to 1, and the category axis carries conversion
         ' in percent.
-        xAxis = Chart.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
-        xAxis.HasTitle = True
-        xAxis.AxisTitle.Text = "Composition"
-        xAxis.MinimumScale = 0
-        xAxis.MaximumScale = 1
-
-        yAxis = Chart.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
+        yAxis = Chart.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
         yAxis.HasTitle = True
-        yAxis.AxisTitle.Text = "Total coversion (%)"
+        yAxis.AxisTitle.Text = "Composition"
         yAxis.MinimumScale = 0
-        yAxis.MaximumScale = 100
+        yAxis.MaximumScale = 1
+
+        xAxis = Chart.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
+        xAxis.HasTitle = True
+        xAxis.AxisTitle.Text = "Total coversion (%)"
+        xAxis.MinimumScale = 0
+        xAxis.MaximumScale = 100
 
         Chart.HasLegend = True
 
     End Sub
 
-    Private Sub Simulation_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Simulation.Click
+    Private Sub Simulation_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Simulation.Click
         LoadingPic.Image = My.Resources.loading
 
         Try
-            Dim M0s, pKp, XIm, pXr, DP0, ratioL, ratioR, CuIs, CuIIs, I20s, kacts, kdeacts, kdcs, kis, kps, kt, ktc, tols As Double
+            Dim M0s, kact0s, kdeact0s, Ns, DP0, RX0s, tes, CuIs, CuIIs, I20s, kacts, kdeacts, kdcs, kis, kps, kt, ktc, tols As Double
             DP0 = CType(DPth.Text, Double)
             M0s = CType(M0.Text, Double)
             ' CuI, CuII and I20 are scaled by M0/DPth. For example, M0 = 10 and DPth = 100 give
             ' 0.1.
-            ratioL = M0s / DP0
-            CuIs = CType(CuI.Text, Double) * ratioL
-            CuIIs = CType(CuII.Text, Double) * ratioL
-            pXr = DP0 * 2
-            pKp = CType(kact0.Text, Double)
-            XIm = CType(kdeact0.Text, Double)
+            RX0s = M0s / DP0
+            CuIs = CType(CuI.Text, Double) * RX0s
+            CuIIs = CType(CuII.Text, Double) * RX0s
+            Ns = DP0 * 2
+            kact0s = CType(kact0.Text, Double)
+            kdeact0s = CType(kdeact0.Text, Double)
             kis = CType(ki.Text, Double)
             kacts = CType(kact.Text, Double)
             kdeacts = CType(kdeact.Text, Double)
@@ -131,10 +131,10 @@ Partial Public Class ATRPHQ
             ' kt and ktc are fixed here and are not read from the form.
             kt = 10000000.0#
 
-            ratioR = CType(te.Text, Double)
+            tes = CType(te.Text, Double)
             ' Tol is entered as an exponent, so 6 gives 1e-6.
             tols = 10 ^ -(CType(Tol.Text, Double))
-            I20s = CType(I20.Text, Double) * ratioL
+            I20s = CType(I20.Text, Double) * RX0s
 
             ktc = 2000000.0#
 
@@ -146,19 +146,19 @@ Partial Public Class ATRPHQ
             ' The element order and count (14 here, 17 below) are the argument layout the compiled
             ' routines read.
             If (NormalATRP.Checked = True) Then
-                values1(0) = pXr
+                values1(0) = Ns
                 values1(1) = M0s
                 values1(2) = CuIs
                 values1(3) = CuIIs
-                values1(4) = ratioL
-                values1(5) = pKp
-                values1(6) = XIm
+                values1(4) = RX0s
+                values1(5) = kact0s
+                values1(6) = kdeact0s
                 values1(7) = kis
                 values1(8) = kacts
                 values1(9) = kdeacts
                 values1(10) = kps
                 values1(11) = kt
-                values1(12) = ratioR
+                values1(12) = tes
                 values1(13) = tols
                 mlarray = New MathWorks.MATLAB.NET.Arrays.MWNumericArray(values1)
 
@@ -169,14 +169,14 @@ Partial Public Class ATRPHQ
                 mwc.atrpsims(mlarray)
             ElseIf (ReverseATRP.Checked = True) Or (SRNIATRP.Checked = True) Or (ICARATRP.Checked = True) Then
                 ' The non-normal variants pass 3 × DPth instead of 2 × DPth.
-                values2(0) = pXr * 1.5
+                values2(0) = Ns * 1.5
                 values2(1) = I20s
                 values2(2) = M0s
                 values2(3) = CuIs
                 values2(4) = CuIIs
-                values2(5) = ratioL
-                values2(6) = pKp
-                values2(7) = XIm
+                values2(5) = RX0s
+                values2(6) = kact0s
+                values2(7) = kdeact0s
                 values2(8) = kis
                 values2(9) = kacts
                 values2(10) = kdeacts
@@ -184,7 +184,7 @@ Partial Public Class ATRPHQ
                 values2(12) = kt
                 values2(13) = kdcs
                 values2(14) = ktc
-                values2(15) = ratioR
+                values2(15) = tes
                 values2(16) = tols
                 mlarray = New MathWorks.MATLAB.NET.Arrays.MWNumericArray(values2)
 
