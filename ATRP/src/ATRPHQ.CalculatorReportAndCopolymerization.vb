@@ -191,16 +191,14 @@ Partial Public Class ATRPHQ
         YXConv = Chart1.SeriesCollection(1)
         YXConv.XValues = XlWrkSht.Range("A2:A11")
         Chart1.ChartType = Excel.XlChartType.xlXYScatterLines
-        ' In these charts myxAxis and myPDIxAxis hold the value (vertical) axis, and the category
-        ' axis carries the x quantity.
-        myxAxis = Chart1.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
-        With myxAxis
+        myyAxis = Chart1.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
+        With myyAxis
             .HasTitle = True
             .AxisTitle.Text = "Conversion (%)"
         End With
 
-        myyAxis = Chart1.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
-        With myyAxis
+        myxAxis = Chart1.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
+        With myxAxis
             .HasTitle = True
             .AxisTitle.Text = "Time (min)"
         End With
@@ -234,16 +232,16 @@ Partial Public Class ATRPHQ
         YXPDI.XValues = XlWrkSht.Range("B3:B11")
         Chart3.ChartType = Excel.XlChartType.xlXYScatterLines
 
-        myPDIxAxis = Chart3.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
-        With myPDIxAxis
+        myPDIyAxis = Chart3.Axes(Excel.XlAxisType.xlValue, Excel.XlAxisGroup.xlPrimary)
+        With myPDIyAxis
             .HasTitle = True
             .AxisTitle.Text = "PDI"
             ' Dispersity Mw/Mn is never below 1, so the axis starts there.
             .MinimumScale = 1
         End With
 
-        myPDIyAxis = Chart3.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
-        With myPDIyAxis
+        myPDIxAxis = Chart3.Axes(Excel.XlAxisType.xlCategory, Excel.XlAxisGroup.xlPrimary)
+        With myPDIxAxis
             .HasTitle = True
             .AxisTitle.Text = "Conversion (%)"
         End With
@@ -283,7 +281,7 @@ Partial Public Class ATRPHQ
     ''' <summary>
     ''' The second monomer reads the same Table_monomer as the first.
     ''' </summary>
-    Private Sub ComboBox10_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMonomer2.SelectedIndexChanged
+    Private Sub CMonomer2_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CMonomer2.SelectedIndexChanged
         If CMonomer2.SelectedIndex > -1 Then
             Monomer2MW.Text = Table_monomer(CMonomer2.SelectedIndex, 0)
             Monomer2bp.Text = Table_monomer(CMonomer2.SelectedIndex, 1)
@@ -304,10 +302,10 @@ Partial Public Class ATRPHQ
     ''' matches the current one, because Text raises TextChanged only on a change. An empty or
     ''' non-numeric box leaves the other one as it is.
     ''' </summary>
-    Private Sub f1_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles f10.TextChanged
+    Private Sub f10_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles f10.TextChanged
         If IsNumeric(f10.Text) Then f20.Text = 1 - CDbl(f10.Text)
     End Sub
-    Private Sub f2_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles f20.TextChanged
+    Private Sub f20_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles f20.TextChanged
         If IsNumeric(f20.Text) Then f10.Text = 1 - CDbl(f20.Text)
     End Sub
     Private Sub CoMonomer1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CoMonomer1.SelectedIndexChanged
@@ -321,11 +319,11 @@ Partial Public Class ATRPHQ
 
         ' r1 and r2 are compared with 1 after implicit conversion from text, once both boxes hold
         ' numbers. When both are below 1 this gives the azeotropic feed fraction f1 = (1 − r2)/(2 −
-        ' r1 − r2). Example: r1 = 0.5 and r2 = 0.2 give Temp = 0.8/0.5 = 1.6, so f1 = 1.6/2.6 ≈
+        ' r1 − r2). Example: r1 = 0.5 and r2 = 0.2 give rr = 0.8/0.5 = 1.6, so f1 = 1.6/2.6 ≈
         ' 0.615. Otherwise both boxes are cleared.
         If IsNumeric(r1.Text) AndAlso IsNumeric(r2.Text) AndAlso r1.Text < 1 AndAlso r2.Text < 1 Then
-            Dim Temp As Double = (1 - CDbl(r2.Text)) / (1 - CDbl(r1.Text))
-            APMonomer1.Text = Temp / (1 + Temp)
+            Dim rr As Double = (1 - CDbl(r2.Text)) / (1 - CDbl(r1.Text))
+            APMonomer1.Text = rr / (1 + rr)
             APMonomer2.Text = 1 - CDbl(APMonomer1.Text)
         Else
             APMonomer1.Clear()
