@@ -1,5 +1,5 @@
 ''' <summary>
-''' The main window's own jobs, driven through its controls as a user would.
+''' What the main window does, driven through its controls as a user would.
 ''' </summary>
 Public Class MainWindowTests
     Inherits MainWindowTest
